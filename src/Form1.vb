@@ -236,7 +236,11 @@ Public Class Form1
                 lb(m, n).Visible = True
                 '位置調整
                 lb(m, n).TextAlign = ContentAlignment.MiddleLeft
-                counter = counter + 1
+                ' As in Next, counter stops at one past the last index when the grid has more cells
+                ' than items.
+                If counter <= w Then
+                    counter = counter + 1
+                End If
 
             Next n
         Next m
