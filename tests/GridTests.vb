@@ -1,8 +1,8 @@
 Public Class GridTests
 
-    Private Function Key(f As FlashMemory.Form1, k As Keys) As List(Of String)
-        Return Answer(Sub() Raise(f, "KeyUp", New KeyEventArgs(k)))
-    End Function
+    Private Sub Key(f As FlashMemory.Form1, k As Keys)
+        Raise(f, "KeyUp", New KeyEventArgs(k))
+    End Sub
 
     <Fact>
     Public Sub SetReadsCheckedFilesInListOrderColumnByColumn()
@@ -32,6 +32,7 @@ Public Class GridTests
         f.NumericUpDown2.Value = 4
         f.NumericUpDown3.Value = 2
         f.BtnSet.PerformClick()
+        Assert.NotEqual(items, Cells(f))
         Assert.Equal(items, Cells(f).OrderBy(Function(s) s))
         f.Close()
     End Sub
@@ -39,13 +40,16 @@ Public Class GridTests
     <Fact>
     Public Sub NextAndRightKeyPageOnAndStopAtTheEnd()
         Dim f = SetGrid(2, 1, WordFile("a.txt", "a1", "a2", "a3", "a4", "a5", "a6"))
-        Assert.Empty(Answer(Sub() f.BtnNext.PerformClick()))
+        f.BtnNext.PerformClick()
         Assert.Equal({"a3", "a4"}, Cells(f))
         Assert.Equal("4/6", f.Lbitem.Text)
-        Assert.Empty(Key(f, Keys.Right))
+        Key(f, Keys.Right)
         Assert.Equal({"a5", "a6"}, Cells(f))
-        Assert.Equal({"最後のアイテムです"}, Answer(Sub() f.BtnNext.PerformClick()))
-        Assert.Equal({"最後のアイテムです"}, Key(f, Keys.Right))
+        Assert.Empty(Said())
+        f.BtnNext.PerformClick()
+        Assert.Equal({"最後のアイテムです"}, Said())
+        Key(f, Keys.Right)
+        Assert.Equal({"最後のアイテムです"}, Said())
         Assert.Equal({"a5", "a6"}, Cells(f))
         Assert.Equal("6/6", f.Lbitem.Text)
         f.Close()
@@ -56,7 +60,8 @@ Public Class GridTests
         Dim f = SetGrid(2, 1, WordFile("a.txt", "a1", "a2", "a3", "a4"))
         f.CheckBox1.Checked = True
         f.BtnNext.PerformClick()
-        Assert.Empty(Answer(Sub() f.BtnNext.PerformClick()))
+        f.BtnNext.PerformClick()
+        Assert.Empty(Said())
         Assert.Equal({"a1", "a2"}, Cells(f))
         Assert.Equal("2/4", f.Lbitem.Text)
         f.Close()
@@ -67,13 +72,16 @@ Public Class GridTests
         Dim f = SetGrid(2, 1, WordFile("a.txt", "a1", "a2", "a3", "a4", "a5", "a6"))
         f.BtnNext.PerformClick()
         f.BtnNext.PerformClick()
-        Assert.Empty(Answer(Sub() f.BtnBack.PerformClick()))
+        f.BtnBack.PerformClick()
         Assert.Equal({"a3", "a4"}, Cells(f))
         Assert.Equal("4/6", f.Lbitem.Text)
-        Assert.Empty(Key(f, Keys.Left))
+        Key(f, Keys.Left)
         Assert.Equal({"a1", "a2"}, Cells(f))
-        Assert.Equal({"最初のアイテムです"}, Answer(Sub() f.BtnBack.PerformClick()))
-        Assert.Equal({"最初のアイテムです"}, Key(f, Keys.Left))
+        Assert.Empty(Said())
+        f.BtnBack.PerformClick()
+        Assert.Equal({"最初のアイテムです"}, Said())
+        Key(f, Keys.Left)
+        Assert.Equal({"最初のアイテムです"}, Said())
         Assert.Equal({"a1", "a2"}, Cells(f))
         Assert.Equal("1/6", f.Lbitem.Text)
         f.Close()
@@ -84,15 +92,20 @@ Public Class GridTests
         Dim f = SetGrid(2, 1, WordFile("a.txt", "a1", "a2", "a3", "a4", "a5"))
         f.BtnNext.PerformClick()
         f.BtnNext.PerformClick()
-        Answer(Sub() f.BtnNext.PerformClick())
+        f.BtnNext.PerformClick()
+        Said()
         Const shift = "この位置からの戻りは表示位置がずれる可能性があります"
-        Assert.Equal({shift}, Answer(Sub() f.BtnBack.PerformClick()))
+        f.BtnBack.PerformClick()
+        Assert.Equal({shift}, Said())
         Assert.Equal("3/5", f.Lbitem.Text)
-        Assert.DoesNotContain(shift, Answer(Sub() f.BtnBack.PerformClick()))
+        f.BtnBack.PerformClick()
+        Assert.DoesNotContain(shift, Said())
         Key(f, Keys.Right)
         f.BtnNext.PerformClick()
-        Answer(Sub() f.BtnNext.PerformClick())
-        Assert.Equal({shift}, Key(f, Keys.Left))
+        f.BtnNext.PerformClick()
+        Said()
+        Key(f, Keys.Left)
+        Assert.Equal({shift}, Said())
         f.Close()
     End Sub
 

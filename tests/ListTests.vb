@@ -12,8 +12,10 @@ Public Class ListTests
     Public Sub OpenByButtonAndMenuAddsNamesAndKeepsPaths()
         Dim a = WordFile("a.txt", "a1", "a2"), b = WordFile("b.txt", "b1", "b2"), c = WordFile("c.txt", "c1", "c2")
         Dim f = Open()
-        Answer(Sub() f.BtnOpen.PerformClick(), Choose(a, b))
-        Answer(Sub() f.openOToolStripMenuItem.PerformClick(), Choose(c))
+        Reply = Choose(a, b)
+        f.BtnOpen.PerformClick()
+        Reply = Choose(c)
+        f.openOToolStripMenuItem.PerformClick()
         Assert.Equal({"a.txt", "b.txt", "c.txt"}, f.CheckedListBox1.Items.Cast(Of String))
         f.NumericUpDown2.Value = 6
         f.BtnCheck.PerformClick()
@@ -24,10 +26,9 @@ Public Class ListTests
 
     <Fact>
     Public Sub DropAddsFilesAndRefusesOtherData()
-        Dim f = Open()
-        Dim a = WordFile("a.txt", "a1", "a2")
-        Assert.Equal(DragDropEffects.Copy, Drop(f, a, WordFile("b.txt", "b1", "b2")).Effect)
+        Dim f = SetGrid(4, 1, WordFile("a.txt", "a1", "a2"), WordFile("b.txt", "b1", "b2"))
         Assert.Equal({"a.txt", "b.txt"}, f.CheckedListBox1.Items.Cast(Of String))
+        Assert.Equal({"a1", "a2", "b1", "b2"}, Cells(f))
         Dim e As New DragEventArgs(New DataObject(DataFormats.Text, "a1"), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
         Raise(f.CheckedListBox1, "DragEnter", e)
         Assert.Equal(DragDropEffects.None, e.Effect)

@@ -6,10 +6,40 @@ Imports System.Reflection
 ' Drives Form1 as a user would, under Mono.
 Friend Module Ui
 
+    ' The texts of the message boxes closed so far, and the answer to the next dialog.
+    Private ReadOnly Messages As New List(Of String)
+    Friend Reply As Action(Of Form)
+
     Friend Function Open() As FlashMemory.Form1
         Dim f As New FlashMemory.Form1()
+        Messages.Clear()
+        ' A timer answers each modal window that the form opens, so that no test can hang on one.
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, AddressOf Answer
+        AddHandler f.FormClosed, Sub() t.Dispose()
+        t.Start()
         f.Show()
         Return f
+    End Function
+
+    ' Closes a message box and keeps its text; hands a dialog to Reply once, or cancels it.
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each w In Application.OpenForms.OfType(Of Form).ToArray()
+            If w.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))
+                w.Close()
+            ElseIf w.GetType().Name = "DialogForm" Then
+                Dim r = Reply
+                Reply = Nothing
+                If r Is Nothing Then Click(w, "Cancel") Else r(w)
+            End If
+        Next
+    End Sub
+
+    ' The texts of the message boxes closed since the last call.
+    Friend Function Said() As String()
+        Said = Messages.ToArray()
+        Messages.Clear()
     End Function
 
     ' Writes a Shift-JIS word list into a new temporary folder and returns its path.
@@ -25,12 +55,11 @@ Friend Module Ui
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
-    Friend Function Drop(f As FlashMemory.Form1, ParamArray files() As String) As DragEventArgs
+    Friend Sub Drop(f As FlashMemory.Form1, ParamArray files() As String)
         Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Raise(f.CheckedListBox1, "DragEnter", e)
         If e.Effect <> DragDropEffects.None Then Raise(f.CheckedListBox1, "DragDrop", e)
-        Return e
-    End Function
+    End Sub
 
     ' Drops the files, checks them all and sets a grid of rows by columns.
     Friend Function SetGrid(rows As Integer, columns As Integer, ParamArray files() As String) As FlashMemory.Form1
@@ -59,31 +88,6 @@ Friend Module Ui
     Friend Sub Click(w As Control, caption As String)
         Parts(Of Button)(w).First(Function(b) b.Text = caption).PerformClick()
     End Sub
-
-    ' Runs act while a timer answers each modal window it opens: a message box is closed and its
-    ' text returned, a dialog is handed to reply, or cancelled when there is none.
-    Friend Function Answer(act As Action, Optional reply As Action(Of Form) = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick,
-            Sub()
-                For Each w In Application.OpenForms.OfType(Of Form).ToArray()
-                    If w.GetType().Name = "MessageBoxForm" Then
-                        texts.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))
-                        w.Close()
-                    ElseIf w.GetType().Name = "DialogForm" Then
-                        If reply Is Nothing Then Click(w, "Cancel") Else reply(w)
-                    End If
-                Next
-            End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
-        Return texts
-    End Function
 
     ' Lets timers run until done is true, for ten seconds at most.
     Friend Function Until(done As Func(Of Boolean)) As Boolean
