@@ -271,7 +271,8 @@ Public Class Form1
             BtnSet.Enabled = False
             BtnOpen.Enabled = False
             ' In auto mode the buttons stay disabled until Stop is pressed or Timer1 reaches the
-            ' end without repeat.
+            ' end without repeat. The first tick also waits the chosen interval.
+            Timer1.Interval = Convert.ToInt32(NumericUpDown1.Value * 1000)
             Timer1.Enabled = True
             Timer2.Enabled = True
 
@@ -685,6 +686,7 @@ Public Class Form1
                 BtnClear.Enabled = False
                 BtnSet.Enabled = False
                 BtnOpen.Enabled = False
+                Timer1.Interval = Convert.ToInt32(NumericUpDown1.Value * 1000)
                 Timer1.Enabled = True
                 Timer2.Enabled = True
 

@@ -4,8 +4,7 @@ Public Class AutoTests
         Dim f = SetGrid(2, 1, WordFile("a.txt", "a1", "a2", "a3", "a4", "a5", "a6"))
         f.RbtAuto.Checked = True
         f.CheckBox1.Checked = repeat
-        f.NumericUpDown1.Value = 0.1D
-        f.BtnNext.PerformClick()
+        f.NumericUpDown1.Value = 0.5D
         Return f
     End Function
 
@@ -16,8 +15,12 @@ Public Class AutoTests
     <Fact>
     Public Sub AutoPagesOnATimerAndGivesTheButtonsBackAtTheEnd()
         Dim f = Auto(False)
+        Dim clock = Diagnostics.Stopwatch.StartNew()
+        f.BtnNext.PerformClick()
         Assert.Equal({False, False, False, False, False}, ButtonsEnabled(f))
         Assert.True(Until(Function() f.BtnNext.Enabled))
+        ' Two ticks of half a second each: one to the last page, one past the end.
+        Assert.InRange(clock.ElapsedMilliseconds, 900, 5000)
         Assert.Equal({"最後のアイテムです"}, Said())
         Assert.Equal({"a5", "a6"}, Cells(f))
         Assert.Equal({True, True, True, True, True}, ButtonsEnabled(f))
@@ -27,6 +30,7 @@ Public Class AutoTests
     <Fact>
     Public Sub AutoWithRepeatGoesOnFromTheStart()
         Dim f = Auto(True)
+        f.BtnNext.PerformClick()
         Assert.True(Until(Function() Cells(f)(0) = "a5") AndAlso Until(Function() Cells(f)(0) = "a1"))
         Assert.Empty(Said())
         Assert.False(f.BtnNext.Enabled)
@@ -35,11 +39,13 @@ Public Class AutoTests
     End Sub
 
     <Fact>
-    Public Sub StopEndsTimedPagingAfterCountingSeconds()
+    Public Sub RightKeyStartsTimedPagingAndStopEndsIt()
         Dim f = SetGrid(1, 1, WordFile("a.txt", "a1", "a2", "a3"))
         f.RbtAuto.Checked = True
-        f.BtnNext.PerformClick()
+        Raise(f, "KeyUp", New KeyEventArgs(Keys.Right))
         Assert.True(Until(Function() f.Lbtime.Text = "1秒"))
+        ' The interval of 3 seconds has not passed yet.
+        Assert.Equal({"a2"}, Cells(f))
         f.BtnStop.PerformClick()
         Assert.False(f.Timer1.Enabled OrElse f.Timer2.Enabled)
         Assert.Equal({True, True, True, True, True}, ButtonsEnabled(f))
