@@ -238,7 +238,7 @@ Public Class Form1
                 lb(m, n).TextAlign = ContentAlignment.MiddleLeft
                 ' As in Next, counter stops at one past the last index when the grid has more cells
                 ' than items.
-                If counter <= w Then
+                If counter <= UBound(textline) Then
                     counter = counter + 1
                 End If
 
