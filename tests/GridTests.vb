@@ -25,12 +25,8 @@ Public Class GridTests
     <Fact>
     Public Sub RandomShowsEveryItemOnce()
         Dim items = {"a", "b", "c", "d", "e", "f", "g", "h"}
-        Dim f = Open()
-        Drop(f, WordFile("a.txt", items))
-        f.BtnCheck.PerformClick()
+        Dim f = SetGrid(4, 2, WordFile("a.txt", items))
         f.RbtRandom.Checked = True
-        f.NumericUpDown2.Value = 4
-        f.NumericUpDown3.Value = 2
         f.BtnSet.PerformClick()
         Assert.NotEqual(items, Cells(f))
         Assert.Equal(items, Cells(f).OrderBy(Function(s) s))

@@ -2,11 +2,8 @@ Public Class MenuTests
 
     <Fact>
     Public Sub OutputSavesItemsInTheirCurrentOrderAsShiftJis()
-        Dim f = Open()
-        Drop(f, WordFile("a.txt", "りんご", "犬", "c", "d", "e", "f"))
-        f.BtnCheck.PerformClick()
+        Dim f = SetGrid(6, 1, WordFile("a.txt", "りんご", "犬", "c", "d", "e", "f"))
         f.RbtRandom.Checked = True
-        f.NumericUpDown2.Value = 6
         f.BtnSet.PerformClick()
         Dim saved = IO.Path.Combine(IO.Path.GetDirectoryName(WordFile("x.txt")), "out.txt")
         Reply = Sub(w)
