@@ -19,9 +19,9 @@ Public Class Form1
     Dim j As Integer '取得されたデータの数
     ''' <summary>
     ''' Set leaves this at the last index of textline, not the count. Output loops up to it
-    ''' inclusively.
+    ''' inclusively. It starts at -1, as nothing is loaded before the first Set.
     ''' </summary>
-    Dim w As Integer '読み込んだデータの数
+    Dim w As Integer = -1 '読み込んだデータの数
     ''' <summary>
     ''' Cell labels indexed (column, row). Set resizes it to yoko by tate.
     ''' </summary>
@@ -100,13 +100,17 @@ Public Class Form1
 
 
         ' Removes the labels of the previous grid, since each Set reparents a fresh set of labels
-        ' into this panel.
+        ' into this panel. Clear does not dispose them, so they are disposed first.
+        For Each old As Label In lb
+            If Not IsNothing(old) Then old.Dispose()
+        Next
         SplitContainer2.Panel2.Controls.Clear()
         '文字数取得
         yoko = Convert.ToInt32(NumericUpDown3.Value)
         tate = Convert.ToInt32(NumericUpDown2.Value)
         '配列のリサイズ用
         w = 0
+        ReDim textline(-1)
         ' CheckedIndices is in ascending order, so files are read in list order, not in the order
         ' they were checked.
         j = CheckedListBox1.CheckedIndices.Count
@@ -135,7 +139,10 @@ Public Class Form1
                 targetfile(i) = FullPaths(k)
 
                 'StreamReaderを取得する
+                Err.Clear()
                 Dim cReader As New StreamReader(targetfile(i), System.Text.Encoding.GetEncoding("Shift-JIS"))
+                ' A file that cannot be opened is reported, and its lines are left out.
+                If Err.Number <> 0 Then MsgBox(targetfile(i) + " を開けませんでした")
 
                 'データを読みこむ
                 Dim [cStr] As String = cReader.ReadLine
@@ -143,8 +150,8 @@ Public Class Form1
                     'resize
                     ReDim Preserve textline(w)
 
-                    ' w restarts at 0, so the first ReDim Preserve shrinks any earlier textline to
-                    ' one element. If the checked files hold no lines, the previous set stays.
+                    ' textline was emptied above, so it holds this set's lines alone. If the checked
+                    ' files hold no lines, it stays empty.
                     textline(w) = [cStr]
                     w = w + 1
 
@@ -398,6 +405,9 @@ Public Class Form1
         FullPaths.Clear()
         CheckedListBox1.Items().Clear()
         counter = 0
+        For Each old As Label In lb
+            If Not IsNothing(old) Then old.Dispose()
+        Next
         SplitContainer2.Panel2.Controls().Clear()
         Lbtime.Text() = ""
         Lbitem.Text() = ""

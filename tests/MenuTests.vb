@@ -2,14 +2,24 @@ Public Class MenuTests
 
     <Fact>
     Public Sub OutputSavesItemsInTheirCurrentOrderAsShiftJis()
-        Dim f = SetGrid(6, 1, WordFile("a.txt", "りんご", "犬", "c", "d", "e", "f"))
+        Dim folder = IO.Path.GetDirectoryName(WordFile("x.txt"))
+        Dim saved = ""
+        Dim save As Action(Of Form) = Sub(w)
+                                          Parts(Of ComboBox)(w)(1).Text = saved
+                                          Click(w, "Save")
+                                      End Sub
+        ' Before any Set nothing is loaded, and the file is left empty.
+        Dim f = Open()
+        saved = IO.Path.Combine(folder, "none.txt")
+        Reply = save
+        f.OutputToolStripMenuItem.PerformClick()
+        Assert.Empty(IO.File.ReadAllBytes(saved))
+        f.Close()
+        f = SetGrid(6, 1, WordFile("a.txt", "りんご", "犬", "c", "d", "e", "f"))
         f.RbtRandom.Checked = True
         f.BtnSet.PerformClick()
-        Dim saved = IO.Path.Combine(IO.Path.GetDirectoryName(WordFile("x.txt")), "out.txt")
-        Reply = Sub(w)
-                    Parts(Of ComboBox)(w)(1).Text = saved
-                    Click(w, "Save")
-                End Sub
+        saved = IO.Path.Combine(folder, "out.txt")
+        Reply = save
         f.OutputToolStripMenuItem.PerformClick()
         Dim expected = String.Concat(Cells(f).Select(Function(item) item & Environment.NewLine))
         Assert.Equal(Text.Encoding.GetEncoding(932).GetBytes(expected), IO.File.ReadAllBytes(saved))
