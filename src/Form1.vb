@@ -14,10 +14,6 @@ Public Class Form1
     ''' </summary>
     Dim counter As Integer 'ラベルの数
     ''' <summary>
-    ''' Holds the number of checked files while Set runs.
-    ''' </summary>
-    Dim j As Integer '取得されたデータの数
-    ''' <summary>
     ''' Set leaves this at the last index of textline, not the count. Output loops up to it
     ''' inclusively. It starts at -1, as nothing is loaded before the first Set.
     ''' </summary>
@@ -113,16 +109,16 @@ Public Class Form1
         ReDim textline(-1)
         ' CheckedIndices is in ascending order, so files are read in list order, not in the order
         ' they were checked.
-        j = CheckedListBox1.CheckedIndices.Count
+        filenum = CheckedListBox1.CheckedIndices.Count
 
         '必要な数の配列生成
-        ReDim ptStr2(j - 1)
+        ReDim ptStr2(filenum - 1)
 
-        For i = 0 To j - 1
+        For i = 0 To filenum - 1
             ptStr2(i) = CheckedListBox1.CheckedIndices(i)
         Next i
 
-        ReDim targetfile(j - 1)
+        ReDim targetfile(filenum - 1)
 
 
 
@@ -130,7 +126,7 @@ Public Class Form1
         With CheckedListBox1
 
             ' Files are read as Shift-JIS, which matches code page 932 used when saving.
-            For i = 0 To j - 1
+            For i = 0 To filenum - 1
 
                 'データソースのインデックスを得る
                 k = ptStr2(i)
