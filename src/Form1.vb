@@ -74,7 +74,7 @@ Public Class Form1
         'ラベルの生成サイズの初期化
 
         'ループ用
-        Dim i, k, m, n, o, p, q, r As Integer
+        Dim i, k, m, n, q, r As Integer
 
         'フォームサイズの取得
         Dim lw, lh As Integer
@@ -84,10 +84,6 @@ Public Class Form1
 
         Dim ss() As Single
         Dim ss2() As Integer
-
-        Dim ptStr As Integer
-        Dim ptStr2() As String
-        Dim tmp As String()
 
 
         'フォントの生成
@@ -112,12 +108,6 @@ Public Class Form1
         filenum = CheckedListBox1.CheckedIndices.Count
 
         '必要な数の配列生成
-        ReDim ptStr2(filenum - 1)
-
-        For i = 0 To filenum - 1
-            ptStr2(i) = CheckedListBox1.CheckedIndices(i)
-        Next i
-
         ReDim targetfile(filenum - 1)
 
 
@@ -129,7 +119,7 @@ Public Class Form1
             For i = 0 To filenum - 1
 
                 'データソースのインデックスを得る
-                k = ptStr2(i)
+                k = .CheckedIndices(i)
 
                 'データソースのフルパスを取得する
                 targetfile(i) = FullPaths(k)
@@ -170,7 +160,6 @@ Public Class Form1
             Randomize()
             ReDim ss(w)
             ReDim ss2(w)
-            ReDim tmp(w)
             For n = 0 To w
                 ss(n) = Rnd()
                 ss2(n) = n
@@ -181,17 +170,11 @@ Public Class Form1
             ' 0.
             Array.Sort(ss, ss2)
 
-            For p = 0 To w
-                tmp(p) = ss2(p)
-
-            Next p
-
 
             ' The shuffled order is built in tmp2 first, because rewriting textline in place would
             ' overwrite items still to be read.
             For q = 0 To w
-                ptStr = tmp(q)
-                tmp2(q) = textline(ptStr)
+                tmp2(q) = textline(ss2(q))
             Next q
             For r = 0 To w
                 textline(r) = tmp2(r)
