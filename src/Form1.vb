@@ -86,11 +86,6 @@ Public Class Form1
         Dim ss2() As Integer
 
 
-        'フォントの生成
-        Dim f As Font = New Font("MS ゴシック", 32)
-
-
-
         ' Removes the labels of the previous grid, since each Set reparents a fresh set of labels
         ' into this panel. Clear does not dispose them, so they are disposed first.
         For Each old As Label In lb
@@ -661,7 +656,7 @@ Public Class Form1
 
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
-        Dim i, j, k, m, n As Integer
+        Dim i, j, m, n As Integer
 
 
         On Error Resume Next
