@@ -41,9 +41,7 @@ Public Class Form1
         Dim ofd As New OpenFileDialog()
 
 
-        Dim application_startup_path As String
-        application_startup_path = Application.StartupPath
-        ofd.InitialDirectory = application_startup_path & "\data"
+        ofd.InitialDirectory = Application.StartupPath & "\data"
         ofd.Filter = _
             "テキストファイル(*.txt)|*.txt|すべてのファイル(*.*)|*.*"
         ofd.Title = "Flash Memoryで開くファイルを選択してください"
@@ -437,13 +435,11 @@ Public Class Form1
 
         '保存するファイルを選択する
         Dim sfd As New SaveFileDialog()
-        Dim application_startup_path As String
         Dim tmp As Integer
-        application_startup_path = Application.StartupPath
         'デフォルトファイル名
         sfd.FileName = "newfile.txt"
         '初期表示ディレクトリ
-        sfd.InitialDirectory = application_startup_path + "\output"
+        sfd.InitialDirectory = Application.StartupPath + "\output"
         '保存ファイルの選択
         sfd.Filter = "テキストファイル(*.txt)|*.txt|HTMLファイル(*.html;*.htm)|*.html;*.htm"
         sfd.Title = "保存先のファイルを選択してください"
@@ -617,9 +613,7 @@ Public Class Form1
         Dim ofd As New OpenFileDialog()
 
 
-        Dim application_startup_path As String
-        application_startup_path = Application.StartupPath
-        ofd.InitialDirectory = application_startup_path & "\data"
+        ofd.InitialDirectory = Application.StartupPath & "\data"
         ofd.Filter = _
             "テキストファイル(*.txt)|*.txt|すべてのファイル(*.*)|*.*"
         ofd.Title = "Flash Memoryで開くファイルを選択してください"
