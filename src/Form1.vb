@@ -80,8 +80,8 @@ Public Class Form1
 
         'データの読み込み
 
-        Dim ss() As Single
-        Dim ss2() As Integer
+        Dim sortkeys() As Single
+        Dim indices() As Integer
 
 
         ' Removes the labels of the previous grid, since each Set reparents a fresh set of labels
@@ -124,19 +124,19 @@ Public Class Form1
                 If Err.Number <> 0 Then MsgBox(targetfile(i) + " を開けませんでした")
 
                 'データを読みこむ
-                Dim [cStr] As String = cReader.ReadLine
-                While Not IsNothing([cStr])
+                Dim cLine As String = cReader.ReadLine
+                While Not IsNothing(cLine)
                     'resize
                     ReDim Preserve textline(w)
 
                     ' textline was emptied above, so it holds this set's lines alone. If the checked
                     ' files hold no lines, it stays empty.
-                    textline(w) = [cStr]
+                    textline(w) = cLine
                     w = w + 1
 
                     'データがなくなるまで1行ずつデータを取得
 
-                    [cStr] = cReader.ReadLine
+                    cLine = cReader.ReadLine
                 End While
                 'ファイルを閉じる
                 cReader.Close()
@@ -151,23 +151,23 @@ Public Class Form1
             ReDim tmp2(w)
 
             Randomize()
-            ReDim ss(w)
-            ReDim ss2(w)
+            ReDim sortkeys(w)
+            ReDim indices(w)
             For n = 0 To w
-                ss(n) = Rnd()
-                ss2(n) = n
+                sortkeys(n) = Rnd()
+                indices(n) = n
 
             Next
             ' Each index gets a random key, and sorting the keys carries the indices along into a
             ' random order. Example: keys 0.7, 0.2, 0.5 with indices 0, 1, 2 sort to indices 1, 2,
             ' 0.
-            Array.Sort(ss, ss2)
+            Array.Sort(sortkeys, indices)
 
 
             ' The shuffled order is built in tmp2 first, because rewriting textline in place would
             ' overwrite items still to be read.
             For q = 0 To w
-                tmp2(q) = textline(ss2(q))
+                tmp2(q) = textline(indices(q))
             Next q
             For r = 0 To w
                 textline(r) = tmp2(r)
@@ -305,13 +305,13 @@ Public Class Form1
         End If
 
         '最後から戻る時の初回戻った時、順番がおかしくなる（textlinenum + 1＞tate*yoko)
-        Dim tmp1 As Integer
-        ' tmp1 is the item count on the short last page. Example: 14 items on a 6-cell page leaves
-        ' 2. When it is nonzero, counter after the last page is not a multiple of the page size,
-        ' so stepping back lands off the usual page boundaries.
-        tmp1 = (textlinenum + 1) Mod (yoko * tate)
+        Dim lastpagenum As Integer
+        ' lastpagenum is the item count on the short last page. Example: 14 items on a 6-cell page
+        ' leaves 2. When it is nonzero, counter after the last page is not a multiple of the page
+        ' size, so stepping back lands off the usual page boundaries.
+        lastpagenum = (textlinenum + 1) Mod (yoko * tate)
 
-        If tmp1 > 0 AndAlso flaglast = 1 Then
+        If lastpagenum > 0 AndAlso flaglast = 1 Then
             MsgBox("この位置からの戻りは表示位置がずれる可能性があります")
             'もう一度同じ表示が来たらメッセージが出ないようにするフラグ
             flaglast = 0
@@ -435,7 +435,7 @@ Public Class Form1
 
         '保存するファイルを選択する
         Dim sfd As New SaveFileDialog()
-        Dim tmp As Integer
+        Dim i As Integer
         'デフォルトファイル名
         sfd.FileName = "newfile.txt"
         '初期表示ディレクトリ
@@ -455,8 +455,8 @@ Public Class Form1
             Dim sw As New StreamWriter(sfd.FileName, False, System.Text.Encoding.GetEncoding(932))
             ' Writes every loaded item in the current order, shuffled if random was chosen, up to
             ' the last index left in w by Set.
-            For tmp = 0 To w
-                sw.WriteLine(textline(tmp))
+            For i = 0 To w
+                sw.WriteLine(textline(i))
             Next
             sw.Close()
         End If
@@ -703,10 +703,10 @@ Public Class Form1
             End If
 
             '最後から戻る時の初回戻った時、順番がおかしくなる（textlinenum + 1＞tate*yoko)
-            Dim tmp1 As Integer
-            tmp1 = (textlinenum + 1) Mod (yoko * tate)
+            Dim lastpagenum As Integer
+            lastpagenum = (textlinenum + 1) Mod (yoko * tate)
 
-            If tmp1 > 0 AndAlso flaglast = 1 Then
+            If lastpagenum > 0 AndAlso flaglast = 1 Then
                 MsgBox("この位置からの戻りは表示位置がずれる可能性があります")
                 'もう一度同じ表示が来たらメッセージが出ないようにするフラグ
                 flaglast = 0
