@@ -633,7 +633,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub closeXToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeXToolStripMenuItem.Click
+    Private Sub closeXToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeXToolStripMenuItem.Click
         Me.Close()
     End Sub
 
